@@ -87,6 +87,8 @@ Public Class UE3_Launcher
             DocGame = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\" + LauncherINI.ReadValue("INI", "GameINIPath")
             DocEngine = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\" + LauncherINI.ReadValue("INI", "EngineINIPath")
         End If
+        GameINI = New IniFile(DocGame)
+        EngineINI = New IniFile(DocEngine)
         'Checks if .ini file exists in startup path.
         If Not System.IO.File.Exists(Application.StartupPath & "\Launcher.ini") Or Not File.Exists(GameExe) Then
             MsgBox("Error initializing. Please make sure the launcher exe and ini are placed right!")
