@@ -284,7 +284,7 @@ Public Class UE3_Launcher
         WebBrowser1.Document.GetElementsByTagName("Div")(44).Style = "Display:none"
     End Sub
 
-    Private Sub UE3_Launcher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UE3_Launcher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
         'Disable admin password typing by default
         AdminBox.ReadOnly = True
         AdminBox.Text = "(Click to enable)"
