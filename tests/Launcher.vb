@@ -23,7 +23,46 @@ Module Launcher
         Return Form
     End Function
 
-    Public Function Ini(ByVal Name As String) As IniFile
-        Return New IniFile(Path.Combine(Folder, Name))
+    Public Function Ini(ByVal ParamArray Names() As String) As IniFile
+        Return New IniFile(Path.Combine(Folder, Path.Combine(Names)))
+    End Function
+
+    ''' <summary>The lines the stand-in game has logged, once it has logged Count of them.</summary>
+    Public Function GameRuns(ByVal Count As Integer) As String()
+        Dim Lines() As String = {}
+        For i As Integer = 1 To 100
+            If File.Exists(GameLog) Then Lines = File.ReadAllLines(GameLog)
+            If Lines.Length >= Count Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return Lines
+    End Function
+
+    ''' <summary>Raises a control's event as the user's mouse does, through its protected On... method.</summary>
+    Public Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+    End Sub
+
+    Public Function Click() As MouseEventArgs
+        Return New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+    End Function
+
+    ''' <summary>Runs Action, answering each message box it shows; gives the boxes' texts.</summary>
+    Public Function Answering(ByVal Action As Action) As List(Of String)
+        Dim Said As New List(Of String)
+        Using Timer As New Timer With {.Interval = 50}
+            AddHandler Timer.Tick,
+                Sub()
+                    For Each Box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If Box.GetType().Name = "MessageBoxForm" Then
+                            Said.Add(Box.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+                            Box.Close()
+                        End If
+                    Next
+                End Sub
+            Timer.Start()
+            Action()
+        End Using
+        Return Said
     End Function
 End Module

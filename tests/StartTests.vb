@@ -20,4 +20,20 @@ Public Class StartTests
             Assert.Equal("7777", Form.HPortBox.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ErrorsWhenLauncherIniGameExeOrIniFilesAreMissing()
+        Const Initializing As String = "Error initializing. Please make sure the launcher exe and ini are placed right!"
+        For Each Missing As String In {"Launcher.ini", "Game.exe"}
+            Lay()
+            File.Delete(Path.Combine(Folder, Missing))
+            Dim Form As UE3_Launcher.UE3_Launcher = Nothing
+            Assert.Equal({Initializing}, Answering(Sub() Form = Open()))
+            Assert.True(Form.IsDisposed)
+        Next
+        Lay()
+        Ini("Launcher.ini").WriteValue("INI", "Enabled", "false")
+        File.Delete(Path.Combine(Folder, "Config", "Engine.ini"))
+        Assert.Equal({"Error loading INI files. Please run the game once to generate them!"}, Answering(Sub() Open().Dispose()))
+    End Sub
 End Class
