@@ -23,8 +23,8 @@ Module Launcher
         Return Form
     End Function
 
-    Public Function Ini(ByVal ParamArray Names() As String) As IniFile
-        Return New IniFile(Path.Combine(Folder, Path.Combine(Names)))
+    Public Function Ini(ByVal Name As String) As IniFile
+        Return New IniFile(Path.Combine(Folder, Name))
     End Function
 
     ''' <summary>The lines the stand-in game has logged, once it has logged Count of them.</summary>
