@@ -300,7 +300,9 @@ Public Class UE3_Launcher
 
     Private Sub WebBrowser1_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser1.ProgressChanged
         ' This runs on every load-progress step, not once, so the element is hidden again as the
-        ' page keeps building.
-        WebBrowser1.Document.GetElementsByTagName("Div")(72).Style = "Display:none"
+        ' page keeps building. The first steps come before the document or that element exists.
+        If WebBrowser1.Document IsNot Nothing AndAlso WebBrowser1.Document.GetElementsByTagName("Div").Count > 72 Then
+            WebBrowser1.Document.GetElementsByTagName("Div")(72).Style = "Display:none"
+        End If
     End Sub
 End Class

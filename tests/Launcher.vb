@@ -40,7 +40,7 @@ Module Launcher
 
     ''' <summary>Raises a control's event as the user's mouse does, through its protected On... method.</summary>
     Public Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
-        GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+        Target.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
     End Sub
 
     Public Function Click() As MouseEventArgs

@@ -22,6 +22,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ChatPanelBearsLoadProgressBeforeThePageExists()
+        Using Form = Open()
+            Raise(Form.WebBrowser1, "OnProgressChanged", New WebBrowserProgressChangedEventArgs(1, 10))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ErrorsWhenLauncherIniGameExeOrIniFilesAreMissing()
         Const Initializing As String = "Error initializing. Please make sure the launcher exe and ini are placed right!"
         For Each Missing As String In {"Launcher.ini", "Game.exe"}
