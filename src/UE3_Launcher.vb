@@ -76,16 +76,17 @@ Public Class UE3_Launcher
     End Sub
 
     Private Sub UE3_Launcher_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        'Is INI disabled? If so, check and see if INIs exist. I not, show error and exit!
-        If LauncherINI.ReadValue("INI", "Enabled") = "false" Then
-            If Not File.Exists(DocGame) Or Not File.Exists(DocEngine) Then
-                MsgBox("Error loading INI files. Please run the game once to generate them!")
-            End If
-        End If
         'Use document directory instead?
         If LauncherINI.ReadValue("INI", "Documents") = "true" Then
             DocGame = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\" + LauncherINI.ReadValue("INI", "GameINIPath")
             DocEngine = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\" + LauncherINI.ReadValue("INI", "EngineINIPath")
+        End If
+        'Is INI disabled? If so, check and see if INIs exist. I not, show error and exit!
+        If LauncherINI.ReadValue("INI", "Enabled") = "false" Then
+            If Not File.Exists(DocGame) Or Not File.Exists(DocEngine) Then
+                MsgBox("Error loading INI files. Please run the game once to generate them!")
+                Me.Close()
+            End If
         End If
         GameINI = New IniFile(DocGame)
         EngineINI = New IniFile(DocEngine)
