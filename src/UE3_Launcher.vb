@@ -14,20 +14,20 @@ Public Class UE3_Launcher
     ''' The form has no border, so a left-button drag on the bare form background is the only way to
     ''' move the window. Presses on child controls do not reach this handler.
     ''' </summary>
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub UE3_Launcher_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsDraggingForm = True
             MousePos = e.Location
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
+    Private Sub UE3_Launcher_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsDraggingForm = False
         End If
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub UE3_Launcher_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If IsDraggingForm Then
             ' Moves the window by how far the cursor has travelled since the grab point. For
             ' example, a window at (100,100) grabbed at (10,10) with the cursor now at (15,12)
