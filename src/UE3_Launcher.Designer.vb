@@ -44,16 +44,16 @@ Partial Class UE3_Launcher
         Me.ServerBox = New System.Windows.Forms.TextBox()
         Me.LangLabel = New System.Windows.Forms.Label()
         Me.LangList = New System.Windows.Forms.ListBox()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.AdminLabel = New System.Windows.Forms.Label()
         Me.AdminBox = New System.Windows.Forms.TextBox()
         Me.EngineButton = New System.Windows.Forms.Button()
         Me.GameButton = New System.Windows.Forms.Button()
         Me.CreditsLabel = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ChatLabel = New System.Windows.Forms.Label()
         Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
         Me.MinButton = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.SupportButton = New System.Windows.Forms.Button()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -292,16 +292,16 @@ Partial Class UE3_Launcher
         Me.LangList.Sorted = True
         Me.LangList.TabIndex = 22
         '
-        'Label2
+        'AdminLabel
         '
-        Me.Label2.BackColor = System.Drawing.Color.Black
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.ForeColor = System.Drawing.Color.White
-        Me.Label2.Location = New System.Drawing.Point(188, 139)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(139, 16)
-        Me.Label2.TabIndex = 25
-        Me.Label2.Text = "Admin Password:"
+        Me.AdminLabel.BackColor = System.Drawing.Color.Black
+        Me.AdminLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.AdminLabel.ForeColor = System.Drawing.Color.White
+        Me.AdminLabel.Location = New System.Drawing.Point(188, 139)
+        Me.AdminLabel.Name = "AdminLabel"
+        Me.AdminLabel.Size = New System.Drawing.Size(139, 16)
+        Me.AdminLabel.TabIndex = 25
+        Me.AdminLabel.Text = "Admin Password:"
         '
         'AdminBox
         '
@@ -360,16 +360,16 @@ Partial Class UE3_Launcher
         Me.PictureBox1.TabIndex = 31
         Me.PictureBox1.TabStop = False
         '
-        'Label1
+        'ChatLabel
         '
-        Me.Label1.BackColor = System.Drawing.Color.Black
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.White
-        Me.Label1.Location = New System.Drawing.Point(427, 217)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(98, 16)
-        Me.Label1.TabIndex = 33
-        Me.Label1.Text = "Loading Chat..."
+        Me.ChatLabel.BackColor = System.Drawing.Color.Black
+        Me.ChatLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChatLabel.ForeColor = System.Drawing.Color.White
+        Me.ChatLabel.Location = New System.Drawing.Point(427, 217)
+        Me.ChatLabel.Name = "ChatLabel"
+        Me.ChatLabel.Size = New System.Drawing.Size(98, 16)
+        Me.ChatLabel.TabIndex = 33
+        Me.ChatLabel.Text = "Loading Chat..."
         '
         'WebBrowser1
         '
@@ -398,17 +398,17 @@ Partial Class UE3_Launcher
         Me.MinButton.Text = "--"
         Me.MinButton.UseVisualStyleBackColor = False
         '
-        'Button1
+        'SupportButton
         '
-        Me.Button1.BackColor = System.Drawing.Color.Black
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.White
-        Me.Button1.Location = New System.Drawing.Point(439, 17)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(63, 26)
-        Me.Button1.TabIndex = 36
-        Me.Button1.Text = "Support"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.SupportButton.BackColor = System.Drawing.Color.Black
+        Me.SupportButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SupportButton.ForeColor = System.Drawing.Color.White
+        Me.SupportButton.Location = New System.Drawing.Point(439, 17)
+        Me.SupportButton.Name = "SupportButton"
+        Me.SupportButton.Size = New System.Drawing.Size(63, 26)
+        Me.SupportButton.TabIndex = 36
+        Me.SupportButton.Text = "Support"
+        Me.SupportButton.UseVisualStyleBackColor = False
         '
         'UE3_Launcher
         '
@@ -416,15 +416,15 @@ Partial Class UE3_Launcher
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(585, 430)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.SupportButton)
         Me.Controls.Add(Me.MinButton)
         Me.Controls.Add(Me.WebBrowser1)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.ChatLabel)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.CreditsLabel)
         Me.Controls.Add(Me.EngineButton)
         Me.Controls.Add(Me.GameButton)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.AdminLabel)
         Me.Controls.Add(Me.AdminBox)
         Me.Controls.Add(Me.LangLabel)
         Me.Controls.Add(Me.LangList)
@@ -478,15 +478,15 @@ Partial Class UE3_Launcher
     Friend WithEvents ServerBox As System.Windows.Forms.TextBox
     Friend WithEvents LangLabel As System.Windows.Forms.Label
     Friend WithEvents LangList As System.Windows.Forms.ListBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents AdminLabel As System.Windows.Forms.Label
     Friend WithEvents AdminBox As System.Windows.Forms.TextBox
     Friend WithEvents EngineButton As System.Windows.Forms.Button
     Friend WithEvents GameButton As System.Windows.Forms.Button
     Friend WithEvents CreditsLabel As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ChatLabel As System.Windows.Forms.Label
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents MinButton As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents SupportButton As System.Windows.Forms.Button
 
 End Class

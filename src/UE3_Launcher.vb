@@ -295,7 +295,7 @@ Public Class UE3_Launcher
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub SupportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupportButton.Click
         Process.Start("http://northgate.example")
     End Sub
 
