@@ -59,4 +59,14 @@ Public Class ButtonTests
             Assert.Equal(FormWindowState.Minimized, Form.WindowState)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DragOnTheBackgroundMovesTheLauncher()
+        Using Form = Open()
+            Form.Location = New Drawing.Point(100, 100)
+            Raise(Form, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+            Raise(Form, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 15, 12, 0))
+            Assert.Equal(New Drawing.Point(105, 102), Form.Location)
+        End Using
+    End Sub
 End Class
