@@ -32,9 +32,7 @@ Public Class UE3_Launcher
             ' Moves the window by how far the cursor has travelled since the grab point. For
             ' example, a window at (100,100) grabbed at (10,10) with the cursor now at (15,12)
             ' moves to (105,102), which keeps the grab point under the cursor.
-            Dim p As Point = New Point(Me.Location + (e.Location - Me.MousePos))
-            Me.Location = p
-            p = Nothing
+            Me.Location = Me.Location + (e.Location - Me.MousePos)
         End If
     End Sub
 
